@@ -50,12 +50,12 @@ Public Class MDIParent1
     Public Sub showRpt(ByVal opt As Boolean, ByVal strlst As String)
         Dim oform As New frmRpt
         oform.MdiParent = Me
-        frmRpt.PrintAllData(opt, strlst)
+        oform.PrintAllData(opt, strlst)
 
     End Sub
     Public Sub showCustRpt(ByVal opt As Boolean, ByVal optcust As Boolean, ByVal intid As Long, ByVal strnm As String, ByVal strlst As String)
         Dim oform As New frmRpt
         oform.MdiParent = Me
-        frmRpt.PrintCustData(opt, optcust, intid, strnm, strlst)
+        oform.PrintCustData(opt, optcust, intid, strnm, strlst)
     End Sub
 End Class

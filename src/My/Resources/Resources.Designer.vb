@@ -67,6 +67,16 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property RenmeDor() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("RenmeDor", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property reports() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("reports", resourceCulture)
