@@ -32,11 +32,11 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbParameterCollection
-        Inherits List(Of Object)
+        Friend ReadOnly Values As New List(Of Object)
 
         ' OLE DB binds each ? by position, so the name is not used.
         Public Sub AddWithValue(ByVal parameterName As String, ByVal value As Object)
-            Add(value)
+            Values.Add(value)
         End Sub
     End Class
 
@@ -55,7 +55,7 @@ Namespace Global.System.Data.OleDb
             ' isnull is a keyword in SQLite; quoted, it names the registered function.
             sql = Regex.Replace(sql, "\bisnull\s*\(", "[isnull](", RegexOptions.IgnoreCase)
             Dim cmd As New SqliteCommand(sql, cn.Connection)
-            For Each value As Object In Parameters
+            For Each value As Object In Parameters.Values
                 cmd.Parameters.Add(New SqliteParameter With {.Value = value})
             Next
             Return cmd
