@@ -58,6 +58,7 @@ Public Class FrmInv
             cbocust.Items.Add(dr(0))
             i += 1
         End While
+        dr.Close()
     End Sub
 
     Private Sub fillDealer()
@@ -70,6 +71,7 @@ Public Class FrmInv
         While dr.Read
             cbodealer.Items.Add(dr(0))
         End While
+        dr.Close()
     End Sub
 
     Private Sub cleardata()
@@ -89,8 +91,8 @@ Public Class FrmInv
             btnExit.Text = "&Cancel"
             btnedit.Enabled = False
             txtenable()
-            ' The next invoice number is the row count plus one, padded to three digits.
-            Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand("select count(intinvno) from inv", cn)
+            ' The next invoice number is the highest one plus one, padded to three digits.
+            Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand("select iif(isnull(max(intinvno)),0,max(intinvno)) from inv", cn)
             txtinvno.Text = Format(cm.ExecuteScalar + 1, "000")
         Else
             If checkdata() = False Then Exit Sub
@@ -144,7 +146,7 @@ Public Class FrmInv
     Private Sub cbocust_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocust.SelectedIndexChanged
         Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand("select straddress from cust where intid=?", cn)
         cm.Parameters.AddWithValue("@id", intcust(cbocust.SelectedIndex))
-        txtadd.Text = cm.ExecuteScalar
+        txtadd.Text = cm.ExecuteScalar & ""
     End Sub
 
     Private Sub txtinvno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtinvno.KeyPress, txtamt.KeyPress

@@ -63,6 +63,7 @@ Public Class FrmRec
             cbocust.Items.Add(dr(0))
             i += 1
         End While
+        dr.Close()
     End Sub
     Private Sub fillInv()
         ' Needs a customer selected; with SelectedIndex at -1 the array lookup throws.
@@ -78,6 +79,7 @@ Public Class FrmRec
             cboinv.Items.Add(dr(0))
             i += 1
         End While
+        dr.Close()
     End Sub
     Private Sub cleardata()
         txtrno.Text = ""
@@ -100,10 +102,10 @@ Public Class FrmRec
             btnedit.Enabled = False
             grd.Enabled = False
             txtenable()
-            Dim strsql As String = "select count(intrno) from rec "
+            Dim strsql As String = "select iif(isnull(max(intrno)),0,max(intrno)) from rec "
             Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand(strsql, cn)
-            ' The next receipt number is the row count plus one, padded to three digits: with 41
-            ' receipts it shows "042", which Val stores as 42.
+            ' The next receipt number is the highest one plus one, padded to three digits: after
+            ' receipt 41 it shows "042", which Val stores as 42.
             txtrno.Text = cm.ExecuteScalar()
             txtrno.Text = Format(Val(txtrno.Text) + 1, "000")
         Else
@@ -123,7 +125,7 @@ Public Class FrmRec
 
             ' The values follow the table's column order: id, receipt no, customer, invoice, date,
             ' amount, remarks. The remarks go in through the ? placeholder.
-            strsql = "insert into rec values(" & intid & "," & Val(txtrno.Text) & "," & intcust(cbocust.SelectedIndex) & "," & intinv(cboinv.SelectedIndex) & ",#" & Format(dtprecdate.Value, "dd-MMM-yyyy") & "#," & Val(txtpay.Text) & ",?)"
+            strsql = "insert into rec values(" & intid & "," & Val(txtrno.Text) & "," & intcust(cbocust.SelectedIndex) & "," & intinv(cboinv.SelectedIndex) & ",#" & dtprecdate.Value.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#," & Val(txtpay.Text) & ",?)"
             cm = New OleDb.OleDbCommand(strsql, cn)
             cm.Parameters.AddWithValue("@remarks", txtremarks.Text)
             cm.ExecuteNonQuery()
@@ -143,12 +145,23 @@ Public Class FrmRec
         ElseIf Trim(cboinv.Text) = "" Then
             checkdata = False
             MsgBox("Please select invoice")
-        ElseIf Val(txtpay.Text) > Val(txtpen.Text) Then
+        ElseIf Val(txtpay.Text) > Val(txtpen.Text) + editedAmount() Then
             checkdata = False
             MsgBox("Can't pay more then invoice pending amount")
         Else
             checkdata = True
         End If
+    End Function
+    ''' <summary>
+    ''' While a receipt is edited on its own invoice, the pending amount already has its stored
+    ''' amount taken off; this gives that amount back, and 0 otherwise.
+    ''' </summary>
+    Private Function editedAmount() As Double
+        If btnedit.Text <> "&Update" Then Return 0
+        Dim cm As OleDbCommand = New OleDbCommand("select iif(isnull(sum(intramt)),0,sum(intramt)) from rec where intid=? and intinv=?", cn)
+        cm.Parameters.AddWithValue("@id", intRec)
+        cm.Parameters.AddWithValue("@inv", intinv(cboinv.SelectedIndex))
+        Return cm.ExecuteScalar
     End Function
 
     Private Sub cbocust_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocust.SelectedIndexChanged
@@ -156,7 +169,7 @@ Public Class FrmRec
         Dim strsql As String = "select straddress from cust where intid=" & intcust(cbocust.SelectedIndex)
         Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand(strsql, cn)
 
-        txtadd.Text = cm.ExecuteScalar
+        txtadd.Text = cm.ExecuteScalar & ""
         txtinvamt.Text = "0.00"
         txtpen.Text = "0.00"
         txtpay.Text = "0.00"
@@ -274,7 +287,7 @@ Public Class FrmRec
                 Exit Sub
             End If
             Dim strsql As String = "update rec set intcust= " & intcust(cbocust.SelectedIndex)
-            strsql = strsql & " , datrdate=#" & Format(dtprecdate.Value, "dd-MMM-yyyy")
+            strsql = strsql & " , datrdate=#" & dtprecdate.Value.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture)
             strsql = strsql & "#, intinv=" & intinv(cboinv.SelectedIndex)
             strsql = strsql & ", strremarks=?"
             ' The row is matched on intRec, the hidden id taken from the last grid click; the
@@ -301,6 +314,7 @@ Public Class FrmRec
             Dim strsql As String = "delete from rec where intid=" & grd.Item(0, grd.SelectedRows(0).Index).Value
             Dim cm As OleDbCommand = New OleDbCommand(strsql, cn)
             cm.ExecuteNonQuery()
+            cleardata()
             fillgrid()
         End If
     End Sub

@@ -41,6 +41,7 @@ Public Class frmLedger
             cbocust.Items.Add(rd(0))
             i += 1
         End While
+        rd.Close()
         ' Setting the index raises SelectedIndexChanged, which loads the address for the first
         ' item.
         cbocust.SelectedIndex = 0
@@ -64,6 +65,7 @@ Public Class frmLedger
             cbocust.Items.Add(rd(0))
             i += 1
         End While
+        rd.Close()
         cbocust.SelectedIndex = 0
 
     End Sub
@@ -79,7 +81,7 @@ Public Class frmLedger
     Private Sub cbocust_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocust.SelectedIndexChanged
         Dim str As String = "select straddress from cust where intid=" & intcust(cbocust.SelectedIndex)
         Dim Cmd As OleDbCommand = New OleDbCommand(str, cn)
-        txtaddress.Text = Cmd.ExecuteScalar()
+        txtaddress.Text = Cmd.ExecuteScalar() & ""
 
     End Sub
 
@@ -110,8 +112,8 @@ Public Class frmLedger
                 ' Overdue means a due date on or before today. Only receipts against those same
                 ' invoices are counted, so payments on invoices not yet due do not reduce the
                 ' overdue figure.
-                str = str & " (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid in (select intid from inv where duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#)) as [Invoice Amount] "
-                str = str & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv in (select intid from inv where duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#)) as [Receipt Amount]"
+                str = str & " (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid in (select intid from inv where duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#)) as [Invoice Amount] "
+                str = str & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv in (select intid from inv where duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#)) as [Receipt Amount]"
                 str = str & " from cust c) as t where [invoice Amount]-[Receipt Amount]>0  order by t.customer"
                 Dim ds As New DataSet
                 Dim da As New OleDbDataAdapter(str, cn)
@@ -157,7 +159,7 @@ Public Class frmLedger
                     str = str & " , (select iif(isnull(strcontactno),'',strcontactno) from cust where strcustomer=(select strdealer from inv where intcustid=c.intid and intid=i.intid)) as [Dealer PH]  "
                     str = str & " , (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid=i.intid) as [invoice Amount] "
                     str = str & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv=i.intid) as [Receipt Amount] "
-                    str = str & " , intinvno,datdate,duedate from cust c,inv i where c.intid= " & intcust(cbocust.SelectedIndex) & "  and i.intcustid=c.intid and i.duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
+                    str = str & " , intinvno,datdate,duedate from cust c,inv i where c.intid= " & intcust(cbocust.SelectedIndex) & "  and i.intcustid=c.intid and i.duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
                     Dim ds As New DataSet
                     Dim da As New OleDbDataAdapter(str, cn)
                     da.Fill(ds, "t")
@@ -200,7 +202,7 @@ Public Class frmLedger
                     str = str & " , (select iif(isnull(strcontactno),'',strcontactno) from cust where strcustomer=(select strdealer from inv where intcustid=c.intid and intid=i.intid)) as [Dealer PH]  "
                     str = str & " , (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid=i.intid) as [invoice Amount] "
                     str = str & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv=i.intid) as [Receipt Amount] "
-                    str = str & " , intinvno,datdate,duedate from cust c,inv i where  c.intid= i.intcustid and i.strdealer=? and i.duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
+                    str = str & " , intinvno,datdate,duedate from cust c,inv i where  c.intid= i.intcustid and i.strdealer=? and i.duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
                     Dim ds As New DataSet
                     Dim da As New OleDbDataAdapter(str, cn)
                     da.SelectCommand.Parameters.AddWithValue("@dealer", cbocust.Text)

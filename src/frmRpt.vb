@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frmRpt
     ''' <summary>
-    ''' Replaced with a new open connection by each print call.
+    ''' Opened by each print call and closed once the report data is read.
     ''' </summary>
     Dim cn As OleDb.OleDbConnection
     ''' <summary>
@@ -36,15 +36,19 @@ Public Class frmRpt
             strSql = "select Customer,Address,[Invoice Amount],[Receipt Amount],t.[Invoice Amount]-t.[Receipt Amount] as [Pending Amt]  from (select c.strcustomer as Customer,c.straddress as Address,"
             ' The date goes in as a Jet #dd-MMM-yyyy# literal, so today's due invoices are
             ' included.
-            strSql = strSql & " (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid in (select intid from inv where duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#)) as [Invoice Amount] "
+            strSql = strSql & " (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid in (select intid from inv where duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#)) as [Invoice Amount] "
             ' Receipts are matched to due invoices through intinv, so payments against invoices
             ' not yet due leave the past-due balance unchanged.
-            strSql = strSql & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv in (select intid from inv where duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#)) as [Receipt Amount]"
+            strSql = strSql & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv in (select intid from inv where duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#)) as [Receipt Amount]"
             strSql = strSql & " from cust c) as t where [invoice Amount]-[Receipt Amount]>0  order by t.customer"
         End If
         ds = New DataSet()
         da = New OleDb.OleDbDataAdapter(strSql, cn)
-        da.Fill(ds, "cust")
+        Try
+            da.Fill(ds, "cust")
+        Finally
+            cn.Close()
+        End Try
 
         ' Fill named the only table cust, so table 0 is the report data.
         CR.SetDataSource(ds.Tables(0))
@@ -93,7 +97,7 @@ Public Class frmRpt
                 strSql = strSql & " , (select iif(isnull(strcontactno),'',strcontactno) from cust where strcustomer=(select strdealer from inv where intcustid=c.intid and intid=i.intid)) as [Dealer PH]  "
                 strSql = strSql & " , (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid=i.intid) as [invoice Amount] "
                 strSql = strSql & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv=i.intid) as [Receipt Amount] "
-                strSql = strSql & " , intinvno,datdate,duedate from cust c,inv i where c.intid= " & intid & "  and i.intcustid=c.intid and i.duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
+                strSql = strSql & " , intinvno,datdate,duedate from cust c,inv i where c.intid= " & intid & "  and i.intcustid=c.intid and i.duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
             End If
 
         Else
@@ -114,7 +118,7 @@ Public Class frmRpt
                 strSql = strSql & " , (select iif(isnull(strcontactno),'',strcontactno) from cust where strcustomer=(select strdealer from inv where intcustid=c.intid and intid=i.intid)) as [Dealer PH]  "
                 strSql = strSql & " , (select iif(isnull(sum(invamt)),0,sum(invamt)) from inv where intcustid=c.intid and intid=i.intid) as [invoice Amount] "
                 strSql = strSql & " ,(select iif(isnull(sum( intramt)),0,sum(intramt)) from rec where intcust=c.intid and intinv=i.intid) as [Receipt Amount] "
-                strSql = strSql & " , intinvno,datdate,duedate from cust c,inv i where  c.intid= i.intcustid and i.strdealer=? and i.duedate<=#" & Format(Now.Date, "dd-MMM-yyyy") & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
+                strSql = strSql & " , intinvno,datdate,duedate from cust c,inv i where  c.intid= i.intcustid and i.strdealer=? and i.duedate<=#" & Now.Date.ToString("dd-MMM-yyyy", CultureInfo.InvariantCulture) & "#) as  t  where t.[invoice Amount]-t.[Receipt Amount] >0"
 
             End If
         End If
@@ -128,7 +132,11 @@ Public Class frmRpt
             ' string.
             da.SelectCommand.Parameters.AddWithValue("strdealer", If(strnm, ""))
         End If
-        da.Fill(ds, "cust")
+        Try
+            da.Fill(ds, "cust")
+        Finally
+            cn.Close()
+        End Try
 
         CR.SetDataSource(ds.Tables(0))
 

@@ -1,9 +1,9 @@
 ' Stand-in for the Jet OLE DB provider (System.Data.OleDb), which neither Mono nor this machine has.
 ' It holds only the members that the program calls and hands the work on to SQLite through
 ' Mono.Data.Sqlite, on the file that "data source" names. Where Jet's dialect and SQLite's differ,
-' it passes the SQL over: #date# literals become the text that Mono.Data.Sqlite writes for a
-' DateTime, isnull(x) is a registered function, and each ? is bound by position, whatever the
-' parameter's name.
+' it passes the SQL over: #date# literals, read in English as Jet reads them whatever the regional
+' setting, become the text that Mono.Data.Sqlite writes for a DateTime, isnull(x) is a registered
+' function, and each ? is bound by position, whatever the parameter's name.
 Imports System.Data.Common
 Imports System.Globalization
 Imports System.IO
@@ -29,6 +29,10 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             Connection.Open()
         End Sub
+
+        Public Sub Close()
+            Connection.Close()
+        End Sub
     End Class
 
     Public Class OleDbParameterCollection
@@ -51,7 +55,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Friend Function ToSqlite() As SqliteCommand
-            Dim sql As String = Regex.Replace(commandText, "#([^#]*)#", Function(m) "'" & Date.Parse(m.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "'")
+            Dim sql As String = Regex.Replace(commandText, "#([^#]*)#", Function(m) "'" & Date.Parse(m.Groups(1).Value, CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "'")
             ' isnull is a keyword in SQLite; quoted, it names the registered function.
             sql = Regex.Replace(sql, "\bisnull\s*\(", "[isnull](", RegexOptions.IgnoreCase)
             Dim cmd As New SqliteCommand(sql, cn.Connection)
@@ -84,6 +88,10 @@ Namespace Global.System.Data.OleDb
         Public Function Read() As Boolean
             Return reader.Read()
         End Function
+
+        Public Sub Close()
+            reader.Close()
+        End Sub
 
         Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
             Get

@@ -17,13 +17,22 @@ Public Class OutstandingTests
     Public Sub RefreshPending_CountsDueInvoicesAndTheirOwnReceiptsOnly()
         Dim frm As frmLedger = Open(Of frmLedger)("LedgerToolStripMenuItem")
         Find(Of RadioButton)(frm, "OptPending").Checked = True
-        Click(frm, "btnRefresh")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Click(frm, "btnRefresh")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal({"Asha Traders|1000|500|500", "Bala Stores|700|250|450"}, Rows(Find(Of DataGridView)(frm, "grd"), "Customer", "Invoice Amount", "Receipt Amount", "Pending Amt"))
     End Sub
 
     <Fact>
     Public Sub RefreshCustomer_ListsUnpaidInvoicesWithTheirDealer()
+        Execute("update cust set straddress=null where intid=2")
         Dim frm As frmLedger = Open(Of frmLedger)("LedgerToolStripMenuItem")
+        Pick(frm, "cbocust", "Bala Stores")
+        Assert.Equal("", Find(Of TextBox)(frm, "txtaddress").Text)
         Pick(frm, "cbocust", "Asha Traders")
         Assert.Equal("Pune", Find(Of TextBox)(frm, "txtaddress").Text)
         Click(frm, "btnRefresh")

@@ -29,10 +29,10 @@ Public Class ReceiptTests
         Assert.Equal("Asha Traders", Find(Of ComboBox)(frm, "cbocust").Text)
         Assert.Equal("300", Find(Of TextBox)(frm, "txtpay").Text)
         Click(frm, "btnedit")
-        Find(Of TextBox)(frm, "txtpay").Text = "250"
+        Find(Of TextBox)(frm, "txtpay").Text = "700"
         Find(Of TextBox)(frm, "txtremarks").Text = "part"
-        Click(frm, "btnedit")
-        Assert.Equal(1L, Execute("select count(*) from rec where intid=1 and intramt=250 and strremarks='part'"))
+        Assert.Null(Answer(Sub() Click(frm, "btnedit")))
+        Assert.Equal(1L, Execute("select count(*) from rec where intid=1 and intramt=700 and strremarks='part'"))
         ClickRow(grd, 1)
         Assert.Equal("Do you really want to delete Receipt No. 2", Answer(Sub() Click(frm, "btnDelete"), DialogResult.Yes))
         Assert.Equal(0L, Execute("select count(*) from rec where intid=2"))

@@ -8,6 +8,9 @@ Public Class ReportTests
     Private Function Print(ByVal frm As frmLedger) As String()
         Click(frm, "btnPrint")
         Dim rpt As frmRpt = Assert.Single(Main.MdiChildren.OfType(Of frmRpt))
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim cn As Object = GetType(frmRpt).GetField("cn", flags).GetValue(rpt)
+        Assert.Equal(ConnectionState.Closed, CType(cn.GetType().GetField("Connection", flags).GetValue(cn), IDbConnection).State)
         Return Rows(Find(Of Control)(rpt, "Crview").Controls.OfType(Of DataGridView).Single, "Customer", "Pending Amt")
     End Function
 
