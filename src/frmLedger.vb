@@ -224,9 +224,14 @@ Public Class frmLedger
         fillDealer()
     End Sub
 
+    Private Sub selection_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocust.SelectedIndexChanged, optAll.CheckedChanged
+        ' The grid no longer shows the chosen data, so Print asks for Refresh again.
+        grd.DataSource = Nothing
+    End Sub
+
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' The grid is only filled by Refresh, so an empty grid means no selection has been loaded
-        ' yet.
+        ' The grid is only filled by Refresh and emptied when a choice changes, so an empty grid
+        ' means the current selection has not been loaded yet.
         If grd.RowCount > 0 Then
             If cbocust.Text = "All" Then
                 MDIParent1.showRpt(optAll.Checked, "")
