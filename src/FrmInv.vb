@@ -150,8 +150,8 @@ Public Class FrmInv
     End Sub
 
     Private Sub txtinvno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtinvno.KeyPress, txtamt.KeyPress
-        ' Only digits and backspace (Chr(8)) get through.
-        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = Chr(8)) Then
+        ' Only digits and backspace get through.
+        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = ControlChars.Back) Then
             e.KeyChar = Nothing
         End If
     End Sub

@@ -320,8 +320,8 @@ Public Class FrmRec
     End Sub
 
     Private Sub txtrno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtrno.KeyPress
-        ' Only digits and backspace (Chr(8)) get through.
-        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = Chr(8)) Then
+        ' Only digits and backspace get through.
+        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = ControlChars.Back) Then
             e.KeyChar = Nothing
         End If
     End Sub
@@ -331,7 +331,7 @@ Public Class FrmRec
     End Sub
 
     Private Sub txtpay_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpay.KeyPress
-        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = Chr(8)) Then
+        If Not (e.KeyChar >= "0" And e.KeyChar <= "9") And Not (e.KeyChar = ControlChars.Back) Then
             e.KeyChar = Nothing
         End If
     End Sub
