@@ -106,8 +106,7 @@ Public Class FrmRec
             Dim cm As OleDb.OleDbCommand = New OleDb.OleDbCommand(strsql, cn)
             ' The next receipt number is the highest one plus one, padded to three digits: after
             ' receipt 41 it shows "042", which Val stores as 42.
-            txtrno.Text = cm.ExecuteScalar()
-            txtrno.Text = Format(Val(txtrno.Text) + 1, "000")
+            txtrno.Text = Format(cm.ExecuteScalar + 1, "000")
         Else
             If checkdata() = False Then Exit Sub
             ' Saving is refused when another row already has this receipt number.
